@@ -7,8 +7,8 @@ Public Class LanguageFormTests
     Private ReadOnly translations As New Dictionary(Of String, String) From {
         {"one", "uno"}, {"two", "dos"}, {"three", "tres"}, {"uno", "one"}, {"dos", "two"}, {"tres", "three"}}
 
-    Private Function Open(ParamArray settings As String()) As LanguageForm
-        Dim form = Start(settings)
+    Private Function Open() As LanguageForm
+        Dim form = Start("True", "True")
         Answering(Sub() form.OpenItem.PerformClick(), Pick(list))
         Return form
     End Function
@@ -26,7 +26,7 @@ Public Class LanguageFormTests
 
     <Fact>
     Public Sub OpenListShowsFirstWord()
-        Using form = Open("True", "True")
+        Using form = Open()
             Assert.Contains(form.WordLabel.Text, {"one", "two", "three"})
             Assert.True(form.AnswerTextBox.Visible)
             Assert.True(form.SubmitButton.Visible)
@@ -37,7 +37,7 @@ Public Class LanguageFormTests
 
     <Fact>
     Public Sub CancelledOpenChangesNothing()
-        Using form = Open("True", "True")
+        Using form = Open()
             Dim word = form.WordLabel.Text
             Submit(form, "wrong")
             Assert.Equal({"Open List"}, Answering(Sub() form.OpenItem.PerformClick(), Press("Cancel")))
@@ -49,7 +49,7 @@ Public Class LanguageFormTests
 
     <Fact>
     Public Sub SubmitGradesAnswer()
-        Using form = Open("True", "True")
+        Using form = Open()
             Submit(form, translations(form.WordLabel.Text).ToUpper())
             Assert.Equal("Correct!", form.AnswerLabel.Text)
             Assert.Equal(Color.Green, form.AnswerLabel.ForeColor)
@@ -101,7 +101,7 @@ Public Class LanguageFormTests
 
     <Fact>
     Public Sub DirectionChangesFromNextWord()
-        Using form = Open("True", "True")
+        Using form = Open()
             Dim word = form.WordLabel.Text
             form.ForeignItem.PerformClick()
             Assert.True(form.ForeignItem.Checked)
