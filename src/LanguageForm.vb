@@ -167,11 +167,18 @@ Public Class LanguageForm
                 'Adds one to the count
                 count = count + 1
             Loop Until LineOfText = ""
+            ' With no full pair there is nothing to ask, so the list shown stays as it was.
+            If count < 3 Then
+                inFile.Close()
+                OpenFileDialog.FileName = ""
+                Exit Sub
+            End If
             'Redims the arrays to the size of the list
-            ReDim wordList(1, (count - 1) / 2 - 1)
-            ' A list of 5 pairs gives count = 11, so (11 - 1) / 2 - 1 = 4 and both arrays get
-            ' upper bound 4, matching wordList above.
-            ReDim wordOrder((count - 1) / 2 - 1)
+            ReDim wordList(1, (count - 1) \ 2 - 1)
+            ' A list of 5 pairs gives count = 11, so (11 - 1) \ 2 - 1 = 4 and both arrays get
+            ' upper bound 4, matching wordList above. Integer division leaves out a last English
+            ' word that has no foreign word.
+            ReDim wordOrder((count - 1) \ 2 - 1)
             'Closes the init file and reopens it
             inFile.Close()
             ' Reopened so the second pass starts again at the first line. The first pass only
@@ -199,7 +206,7 @@ Public Class LanguageForm
                 count = count + 1
                 'Sets the line of text variable appropriately
                 LineOfText = inFile.ReadLine()
-            Loop Until LineOfText = ""
+            Loop Until LineOfText = "" Or count2 = wordOrder.Length
             'Closes the file
             inFile.Close()
             'Instantiates new random class and initializes a for...next

@@ -32,6 +32,14 @@ Public Class LanguageFormTests
             Assert.True(form.SubmitButton.Visible)
             Assert.Equal("Submit", form.SubmitButton.Text)
             Assert.Equal("Correct: 100%", form.PercentLabel.Text)
+            ' A last English word with no foreign word is left out of the list.
+            Answering(Sub() form.OpenItem.PerformClick(), Pick(ListFile("one", "uno", "two", "dos", "three")))
+            For i = 1 To 3
+                Assert.Contains(form.WordLabel.Text, {"one", "two"})
+                Submit(form, translations(form.WordLabel.Text))
+                Assert.Equal("Correct!", form.AnswerLabel.Text)
+                form.SubmitButton.PerformClick()
+            Next
         End Using
     End Sub
 
@@ -41,6 +49,8 @@ Public Class LanguageFormTests
             Dim word = form.WordLabel.Text
             Submit(form, "wrong")
             Assert.Equal({"Open List"}, Answering(Sub() form.OpenItem.PerformClick(), Press("Cancel")))
+            ' An empty list has nothing to ask, so it changes nothing either.
+            Answering(Sub() form.OpenItem.PerformClick(), Pick(ListFile()))
             Assert.Equal(word, form.WordLabel.Text)
             Assert.Equal("Next", form.SubmitButton.Text)
             Assert.Equal("Correct: 0%", form.PercentLabel.Text)
